@@ -1,0 +1,111 @@
+Imports System.IO
+Public Class Save_Database
+
+    ''' <summary>
+    ''' Writes the tree as _S and _G per game, _C1 or _C0 per cheat and _L per code line, with LF
+    ''' endings and no final newline.
+    ''' </summary>
+    Public Shared Sub save_as()
+        Dim current_content As String = Nothing
+        Dim codename_counter As Integer = 0
+        Dim code_counter1 As Integer = 0
+        Dim code_counter2 As Integer = 0
+
+        If main_form.save_file.ShowDialog = Windows.Forms.DialogResult.OK And main_form.save_file.FileName <> Nothing Then
+
+            main_form.g_num = main_form.code_tree.Nodes.Item(0).Nodes.Count
+
+
+            ' Content goes to a ".tmp" file first so the final LF can be stripped when it is
+            ' copied to the real file.
+            Dim new_content As TextWriter = File.CreateText(main_form.save_file.FileName & ".tmp")
+
+
+            'codename loop
+            While codename_counter <> main_form.g_num
+
+                Try
+                    current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Text
+                    ' Game text must end in a 10-character id plus one character, with two more
+                    ' before it: "Game (ABCD_12345)" gives id "ABCD_12345" and name "Game".
+                    new_content.Write("_" & "S " & current_content.Substring(current_content.Length - 11, 10) & vbLf)
+                    new_content.Write("_G " & current_content.Substring(0, current_content.Length - 13) & vbLf)
+
+                    ' c code loop init
+                    main_form.c_num = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Count
+
+                    code_counter1 = 0
+
+                Catch ex As Exception
+                End Try
+
+                'c code loop
+                While code_counter1 <> main_form.c_num
+
+                    Try
+                        current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Text
+
+                        ' Is compares references, so only a Tag holding the interned "enabled"
+                        ' literal counts. Any other Tag writes C0.
+                        If main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Tag Is "enabled" Then
+                            new_content.Write("_" & "C1 " & current_content & vbLf)
+                        Else
+                            new_content.Write("_" & "C0 " & current_content & vbLf)
+                        End If
+
+
+                        ' code c2 loop init
+                        main_form.h_num = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Nodes.Count
+
+                        code_counter2 = 0
+
+                    Catch ex As Exception
+                    End Try
+
+                    ' code c2 loop
+                    While code_counter2 <> main_form.h_num
+
+                        Try
+                            current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Nodes.Item(code_counter2).Text
+                            new_content.Write("_" & "L " & current_content & vbLf)
+                            code_counter2 += 1
+                        Catch ex As Exception
+
+                        End Try
+
+                    End While
+
+                    code_counter1 += 1
+                End While
+
+                codename_counter += 1
+            End While
+
+            new_content.Close()
+
+
+            Dim temp_stream As New FileStream(main_form.save_file.FileName & ".tmp", FileMode.Open, FileAccess.Read)
+            Dim _temp_stream As New StreamReader(temp_stream)
+
+            new_content = File.CreateText(main_form.save_file.FileName)
+            current_content = _temp_stream.ReadToEnd
+
+            temp_stream.Close()
+            _temp_stream.Close()
+            File.Delete(main_form.save_file.FileName & ".tmp")
+
+            ' Drops the trailing LF. At least one line must have been written, because empty
+            ' content makes Substring(0, -1) throw.
+            new_content.Write(current_content.Substring(0, current_content.Length - 1))
+
+            new_content.Close()
+
+            ' The root node shows the saved file name, and the unsaved-changes flag clears.
+            main_form.code_tree.Nodes.Item(0).Text = Path.GetFileName(main_form.save_file.FileName)
+            main_form.changes = False
+
+        End If
+
+
+    End Sub
+End Class
