@@ -45,12 +45,12 @@ Public Class Pec_Converter
                 OriginalStreamReader.Close()
                 originalFSR.Close()
 
-                Pec_progress.progressbar.Maximum = total_lines
+                progress_form.progressbar.Maximum = total_lines
 
                 ' DoEvents lets the progress form repaint while the conversion runs on the UI
                 ' thread.
                 main_form.Hide()
-                Pec_progress.Show()
+                progress_form.Show()
                 Application.DoEvents()
 
                 While Not newStreamReader.EndOfStream
@@ -61,18 +61,18 @@ Public Class Pec_Converter
 
                     ' Taken before PerformStep, so it is the share done before this line: Value 50
                     ' of Maximum 200 gives 25.
-                    progress_Value = Convert.ToInt32(Pec_progress.progressbar.Value / Pec_progress.progressbar.Maximum * 100)
-                    Pec_progress.progressbar.PerformStep()
+                    progress_Value = Convert.ToInt32(progress_form.progressbar.Value / progress_form.progressbar.Maximum * 100)
+                    progress_form.progressbar.PerformStep()
 
 
                     ' The label changes once every six lines read inside a cheat block, and again
                     ' near the end.
                     If newLineProgress = 5 Then
-                        Pec_progress.Label1.Text = "Converting..." & progress_Value.ToString & "%"
+                        progress_form.Label1.Text = "Converting..." & progress_Value.ToString & "%"
                     End If
 
                     If progress_Value >= 99 Then
-                        Pec_progress.Label1.Text = "Converting..." & progress_Value.ToString & "%"
+                        progress_form.Label1.Text = "Converting..." & progress_Value.ToString & "%"
                     End If
 
                     If newLineProgress > 5 Then
@@ -126,15 +126,15 @@ Public Class Pec_Converter
                                 CurrentLine = newStreamReader.ReadLine
 
 
-                                progress_Value = Convert.ToInt32(Pec_progress.progressbar.Value / Pec_progress.progressbar.Maximum * 100)
-                                Pec_progress.progressbar.PerformStep()
+                                progress_Value = Convert.ToInt32(progress_form.progressbar.Value / progress_form.progressbar.Maximum * 100)
+                                progress_form.progressbar.PerformStep()
 
                                 If newLineProgress = 5 Then
-                                    Pec_progress.Label1.Text = "Converting..." & progress_Value.ToString & "%"
+                                    progress_form.Label1.Text = "Converting..." & progress_Value.ToString & "%"
                                 End If
 
                                 If progress_Value >= 99 Then
-                                    Pec_progress.Label1.Text = "Converting..." & progress_Value.ToString & "%"
+                                    progress_form.Label1.Text = "Converting..." & progress_Value.ToString & "%"
                                 End If
 
                                 If newLineProgress > 5 Then
@@ -222,8 +222,8 @@ Public Class Pec_Converter
 
 
                 If include_S = True Then
-                    Pec_progress.Hide()
-                    Pec_progress.progressbar.Value = 0
+                    progress_form.Hide()
+                    progress_form.progressbar.Value = 0
 
                     If Show("Database converted Successfully. Open it for editing?", "Conversion Successful", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         load_database.load_databasefile(main_form.save_pec.FileName)
