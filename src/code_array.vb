@@ -5,7 +5,7 @@ Public Class code_array
 
 
     ''' <summary>
-    ''' Adds repeater cheat nodes named "code_name 1" to "code_name N", each holding exactly one
+    ''' Adds repeater cheat nodes named "code_name N" from code_number on, each holding exactly one
     ''' code line. Address and value need a two-character prefix followed by eight hex digits.
     ''' </summary>
     Public Shared Sub array_maker(ByVal code_name As String, ByVal code_number As Integer, ByVal repeater As Integer, ByVal address As String, ByVal value As String, ByVal address_increment As Integer, ByVal value_increment As Integer)
@@ -40,7 +40,7 @@ Public Class code_array
         End Select
 
         For i = 1 To repeater 'repeat array
-            codename_node = New TreeNode(code_name & " " & i.ToString)
+            codename_node = New TreeNode(code_name & " " & (code_number + i - 1).ToString)
 
             If i = 1 Then 'if first instance
                 ' The first entry keeps the address and value exactly as typed.

@@ -160,12 +160,15 @@ Public Class download_cwcheat
             Me.Enabled = False
             zipfile = My.Computer.FileSystem.SpecialDirectories.Temp & "\cwcheat_temp.zip"
             Call unzip()
+            ' Enabled again first: a disabled form ignores Close under Mono.
+            Me.Enabled = True
             Me.Close()
 
         Else
             'An error occured while downloading the file
             Me.Enabled = False
             MsgBox(e.Error.Message)
+            Me.Enabled = True
             Me.Close()
         End If
     End Sub

@@ -78,17 +78,21 @@ start:
             If msg = DialogResult.Yes Then
                 Me.Hide()
                 load_database.load_databasefile(database_file)
+                ' Enabled again first: a disabled form ignores Close under Mono.
+                Me.Enabled = True
                 Me.Close()
                 If main_form.loaded = True Then
                     main_form.statistics()
                 End If
             Else
+                Me.Enabled = True
                 Me.Close()
             End If
         Else
             'An error occured while downloading the file
             Me.Enabled = False
             MsgBox(e.Error.Message)
+            Me.Enabled = True
             Me.Close()
         End If
     End Sub

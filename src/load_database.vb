@@ -175,10 +175,10 @@ Public Class load_database
 
         End While
 
-        ' SwitchEditor is clicked when more than three IDs have "_" at position five, or otherwise
-        ' when POPS is set.
+        ' The POPS editor is chosen when more than three IDs have "_" at position five, and the
+        ' standard editor otherwise.
         If PSPcodes > 3 Then
-            main_form.SwitchEditor.PerformClick()
+            If Not main_form.POPS Then main_form.SwitchEditor.PerformClick()
         Else
             If main_form.POPS Then main_form.SwitchEditor.PerformClick()
         End If

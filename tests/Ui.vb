@@ -4,8 +4,15 @@ Imports System.IO
 ''' Drives the program as a user does: its default forms, and the modal windows its actions open.
 ''' </summary>
 Module Ui
+    ''' <summary>
+    ''' The main window, with the events of the program's downloads brought back to this thread,
+    ''' as Application.Run does.
+    ''' </summary>
     Public ReadOnly Property Main As main_form
         Get
+            If Not TypeOf Threading.SynchronizationContext.Current Is WindowsFormsSynchronizationContext Then
+                Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+            End If
             Return CWcheat_Database_Editor.My.MyProject.Forms.main_form
         End Get
     End Property
