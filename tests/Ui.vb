@@ -41,7 +41,9 @@ Module Ui
     Public Function Answer(ByVal ParamArray replies() As String) As List(Of String)
         Dim said As New List(Of String)
         Dim pending As New Queue(Of String)(replies)
+        If answering IsNot Nothing Then answering.Stop()
         Dim t As New Timer With {.Interval = 150}
+        answering = t
         AddHandler t.Tick, Sub()
                                If pending.Count = 0 Then t.Stop() : Return
                                For Each f As Form In Application.OpenForms
@@ -55,6 +57,15 @@ Module Ui
         t.Start()
         Return said
     End Function
+
+    Private answering As Timer
+
+    ''' <summary>Right-clicks the selected node, so the menu enables its items, and picks one.</summary>
+    Public Sub Context(ByVal item As ToolStripMenuItem)
+        Main.tree_menu.Show(Main.code_tree, New Point(5, 5))
+        item.PerformClick()
+        Main.tree_menu.Close()
+    End Sub
 
     Private Function Texts(ByVal c As Control) As List(Of String)
         Dim all As New List(Of String)

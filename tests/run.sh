@@ -9,7 +9,7 @@ mkdir -p "$out/scratch/tmp"
 nginx -p stubs/ -c nginx.conf -g "pid $pid;" || exit 1
 trap 'kill "$(cat "$pid")"' EXIT
 export MONO_IOMAP=all TMPDIR="$PWD/$out/scratch/tmp" http_proxy=http://127.0.0.1:8089 no_proxy=
-timeout 1200 xvfb-run -a -s "-screen 0 1024x768x24" mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
+timeout 600 xvfb-run -a -s "-screen 0 1024x768x24" mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
   "$out/CWcheatDatabaseEditor.Tests.dll" -parallel none -noappdomain | tee "$out/scratch/result.txt"
 status=${PIPESTATUS[0]}
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "$((\1-\2-\3-\4)) passed, $((\2+\3)) failed"/p' "$out/scratch/result.txt" | sh
