@@ -36,7 +36,7 @@ Module Ui
 
     ''' <summary>
     ''' Answers the modal windows the next action opens, in turn: the text of the button to press,
-    ''' or a path typed into a file dialog. Returns what each window said, for checks.
+    ''' or a path typed into a file dialog. Returns the windows' captions, for checks.
     ''' </summary>
     Public Function Answer(ByVal ParamArray replies() As String) As List(Of String)
         Dim said As New List(Of String)
@@ -48,7 +48,7 @@ Module Ui
                                If pending.Count = 0 Then t.Stop() : Return
                                For Each f As Form In Application.OpenForms
                                    If f.Modal AndAlso f.Visible Then
-                                       said.Add(f.Text & ": " & String.Join(" ", Texts(f)))
+                                       said.Add(f.Text)
                                        Reply(f, pending.Dequeue())
                                        Return
                                    End If
@@ -66,15 +66,6 @@ Module Ui
         item.PerformClick()
         Main.tree_menu.Close()
     End Sub
-
-    Private Function Texts(ByVal c As Control) As List(Of String)
-        Dim all As New List(Of String)
-        For Each child As Control In c.Controls
-            If TypeOf child Is Label Then all.Add(child.Text)
-            all.AddRange(Texts(child))
-        Next
-        Return all
-    End Function
 
     Private Sub Reply(ByVal f As Form, ByVal reply As String)
         Dim typed As Boolean = reply.Contains(Path.DirectorySeparatorChar)
