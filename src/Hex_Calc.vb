@@ -251,7 +251,7 @@ Public Class Hex_Calc
         ' Only the first operator of a sequence lands here: it stores the display as oper1 and
         ' queues the symbol. A display of "0" or an empty display is ignored, so no operation
         ' starts from zero.
-        If operation = Nothing And oper1 = Nothing Then
+        If operation = Nothing Then
             If calc_text.Text = Nothing Or calc_text.Text = "0" Then
             Else
                 operation = "*"
@@ -269,7 +269,7 @@ Public Class Hex_Calc
         End If
     End Sub
     Private Sub btn_divide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_divide.Click
-        If operation = Nothing And oper1 = Nothing Then
+        If operation = Nothing Then
             If calc_text.Text = Nothing Or calc_text.Text = "0" Then
             Else
                 operation = "/"
@@ -286,7 +286,7 @@ Public Class Hex_Calc
         End If
     End Sub
     Private Sub btn_add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_add.Click
-        If operation = Nothing And oper1 = Nothing Then
+        If operation = Nothing Then
             If calc_text.Text = Nothing Or calc_text.Text = "0" Then
             Else
                 operation = "+"
@@ -301,7 +301,7 @@ Public Class Hex_Calc
         End If
     End Sub
     Private Sub btn_sub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_sub.Click
-        If operation = Nothing And oper1 = Nothing Then
+        If operation = Nothing Then
             If calc_text.Text = Nothing Or calc_text.Text = "0" Then
             Else
                 operation = "-"
@@ -452,7 +452,7 @@ Public Class Hex_Calc
         If hex_text2.Focused = True Then Exit Sub
         ' Letters in either case map to the A-F buttons, so keyboard input follows the same
         ' eight-digit and edit rules as clicks.
-        If calc_text.Text.Length < 9 And calc_text.Text.Length > 0 Then
+        If calc_text.Text.Length < 9 Then
             Select Case Asc(e.KeyChar)
                 Case 97 To 102, 65 To 70 'a-f, A-F
                     Select Case Asc(e.KeyChar)
@@ -524,15 +524,18 @@ Public Class Hex_Calc
             base_convertor.Text = "Hide Base Convertor"
         End If
 
+        ' The sizes below are for the 6 x 13 font the form was designed at (AutoScaleDimensions);
+        ' they grow with the font the form was scaled to, as its controls did.
+        Dim scale As New SizeF(CurrentAutoScaleDimensions.Width / 6, CurrentAutoScaleDimensions.Height / 13)
         If base_convertor.Checked Then
             ' The converter group boxes sit at y 271 and 312, below the 272-pixel client area set
             ' at design time. The taller height brings them into view, and 304 hides them again.
-            Me.Width = 236
-            Me.Height = 390
+            Me.Width = 236 * scale.Width
+            Me.Height = 390 * scale.Height
         Else
             calc_text.Focus()
-            Me.Width = 236
-            Me.Height = 304
+            Me.Width = 236 * scale.Width
+            Me.Height = 304 * scale.Height
         End If
     End Sub
     Private Sub dec_check(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dec_text.KeyPress

@@ -5,7 +5,7 @@ Public Class ToolTests
         With Forms.Hex_Calc
             .btn_clear.PerformClick()
             For Each key As String In buttons.Split(" "c)
-                Dim name As String = If(key = "+", "btn_add", If(key = "-", "btn_sub", If(key = "/", "btn_divide", If(key = "=", "btn_equals", "btn_" & key))))
+                Dim name As String = If(key = "+", "btn_add", If(key = "-", "btn_sub", If(key = "*", "btn_mult", If(key = "/", "btn_divide", If(key = "=", "btn_equals", "btn_" & key)))))
                 CType(.Controls.Find(name, True)(0), Button).PerformClick()
             Next
             Return .calc_text.Text
@@ -20,6 +20,35 @@ Public Class ToolTests
         Assert.Equal("0", Keys("3 - 5 ="))
         Assert.Equal("", Keys("8 / 0 ="))
         Assert.Equal("E", Keys("7 + 8 - 1 ="))
+    End Sub
+
+    <Fact>
+    Public Sub ANumberTypedAfterAResultStartsTheNextSum()
+        Assert.Equal("29", Keys("F F * 2 = 1 F + A ="))
+    End Sub
+
+    <Fact>
+    Public Sub KeyboardTypesIntoTheCalculatorAfterClear()
+        Keys("clear")
+        With Forms.Hex_Calc.calc_text
+            .WindowTarget.OnMessage(Message.Create(.Handle, &H102, New IntPtr(AscW("3"c)), IntPtr.Zero)) ' WM_CHAR
+            Assert.Equal("3", .Text)
+        End With
+        Forms.Hex_Calc.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BaseConvertorFitsTheScaledCalculator()
+        Main.calc_menu.PerformClick()
+        With Forms.Hex_Calc
+            Dim inside As Func(Of Control(), Boolean) = Function(cs) cs.All(Function(c) .ClientRectangle.Contains(.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))))
+            Dim operators() As Control = {.btn_mult, .btn_divide, .btn_add, .btn_sub, .btn_equals, .btn_clear}
+            .base_convertor.PerformClick()
+            Assert.True(inside(operators.Concat({.GroupBox3, .GroupBox4}).ToArray()))
+            .base_convertor.PerformClick()
+            Assert.True(inside(operators))
+            .Close()
+        End With
     End Sub
 
     <Fact>
