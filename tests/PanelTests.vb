@@ -101,13 +101,20 @@ Public Class PanelTests
         Assert.Equal("Racer (ULUS-10041)", Main.code_tree.Nodes(0).Nodes.Cast(Of TreeNode).Single().Text)
     End Sub
 
+    ''' <summary>Each code name of the tree as "game | code name | its lines", in tree order.</summary>
+    Private Function CodeNames() As List(Of String)
+        Return (From game As TreeNode In Main.code_tree.Nodes(0).Nodes, name As TreeNode In game.Nodes
+                Select game.Text & " | " & name.Text & " | " & String.Join(" ", name.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))).ToList()
+    End Function
+
     <Fact>
-    Public Sub SortOrdersTheGames()
-        Open("small.db")
+    Public Sub SortOrdersGamesAndCodeNamesButKeepsCodeLines()
+        Open("sort.db")
+        Dim before As List(Of String) = CodeNames()
         Answer("OK")
         Main.sort_tree.PerformClick()
-        Assert.Equal("Quest (ULES-00151)", Main.code_tree.Nodes(0).Nodes(0).Text)
-        Assert.Equal("Max Speed", Main.code_tree.Nodes(0).Nodes(1).Nodes(1).Text)
+        Assert.StartsWith("Alpha", Main.code_tree.Nodes(0).Nodes(0).Text)
+        Assert.Equal(before.OrderBy(Function(s) s, StringComparer.Ordinal), CodeNames())
         Assert.True(main_form.changes)
     End Sub
 
