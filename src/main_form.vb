@@ -424,11 +424,12 @@ Public Class main_form
 
     Private Sub FontToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles font_menu.Click
         'Allows user to pick font for treeview
-        choose_font.ShowDialog()
-        ' ShowDialog's result is not read; the tree font is replaced whenever the dialog's font
-        ' differs from the current one in name or size.
+        ' Only a confirmed choice is read; the tree font is replaced when the dialog's font differs
+        ' from the current one in name or size. The tree gets a font of its own, since the dialog
+        ' may dispose the one it returned once its choice changes.
+        If choose_font.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If choose_font.Font.Name <> code_tree.Font.Name Or choose_font.Font.Size <> code_tree.Font.Size Then
-            code_tree.Font = choose_font.Font
+            code_tree.Font = New Font(choose_font.Font, choose_font.Font.Style)
         End If
     End Sub
 

@@ -119,12 +119,18 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub FontIsChosenForTheTree()
+    Public Sub FontIsChosenForTheTreeOnlyWhenConfirmed()
         Open("small.db")
-        Main.choose_font.Font = New Font(FontFamily.GenericMonospace, 14)
-        Answer("OK")
+        Dim before As Font = Main.code_tree.Font
+        Answer("Cancel")
         Main.font_menu.PerformClick()
-        Assert.Equal(14, Main.code_tree.Font.Size)
+        Assert.Same(before, Main.code_tree.Font)
+        Answer("14", "OK")
+        Main.font_menu.PerformClick()
+        Answer("20", "OK")
+        Main.font_menu.PerformClick()
+        Assert.Equal(20, Main.code_tree.Font.Size)
+        Assert.True(Main.code_tree.Font.Height > 0)
     End Sub
 
     <Fact>

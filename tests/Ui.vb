@@ -36,7 +36,8 @@ Module Ui
 
     ''' <summary>
     ''' Answers the modal windows the next action opens, in turn: the text of the button to press,
-    ''' or a path typed into a file dialog. Returns the windows' captions, for checks.
+    ''' an item to pick in a list, or a path typed into a file dialog. Returns the windows'
+    ''' captions, for checks.
     ''' </summary>
     Public Function Answer(ByVal ParamArray replies() As String) As List(Of String)
         Dim said As New List(Of String)
@@ -77,6 +78,9 @@ Module Ui
                 CType(c, Button).PerformClick()
                 Return
             End If
+        Next
+        For Each c As Control In f.Controls
+            If TypeOf c Is ListBox AndAlso CType(c, ListBox).Items.Contains(reply) Then CType(c, ListBox).SelectedItem = reply : Return
         Next
         Throw New InvalidOperationException("No button " & reply & " on " & f.Text)
     End Sub
