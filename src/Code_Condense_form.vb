@@ -134,6 +134,14 @@ Public Class Code_Condense_form
             Exit Sub
         End If
 
+        ' Pasted text passes the keypress filters, so the three counts are checked for digits here.
+        For Each box As TextBox In {repeat_text, address_inc, value_inc}
+            If box.Text Like "*[!0-9]*" Then
+                main_form.tooltip.Show("Please enter a whole number.", box, 2000)
+                Exit Sub
+            End If
+        Next
+
         Dim condense As New code_condense
         condense.condense(codename_text.Text, address_text.Text, value_text.Text, Convert.ToInt16(repeat_text.Text), Convert.ToInt16(address_inc.Text), Convert.ToInt16(value_inc.Text))
         Me.Close()

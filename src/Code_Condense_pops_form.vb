@@ -93,11 +93,11 @@ Public Class Code_Condense_pops_form
     End Sub
     ''' <summary>
     ''' Clamps the repeat count to 255, for example typing "300" turns it into "255". Setting Text
-    ''' fires this handler again, but "255" is not above 255, so it stops there. The empty check
-    ''' avoids converting "" while the user deletes.
+    ''' fires this handler again, but "255" is not above 255, so it stops there. Val reads pasted
+    ''' text only as far as its digits go, and create_btn_Click refuses text that is not a number.
     ''' </summary>
     Private Sub repeat_text_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles repeat_text.TextChanged
-        If (repeat_text.Text <> "" AndAlso Convert.ToInt16(repeat_text.Text) > 255) Then
+        If (repeat_text.Text <> "" AndAlso Val(repeat_text.Text) > 255) Then
             repeat_text.Text = "255"
         End If
     End Sub
@@ -105,7 +105,7 @@ Public Class Code_Condense_pops_form
     ''' Same 255 clamp as the repeat count, applied to the address increment.
     ''' </summary>
     Private Sub a_inc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles a_inc.TextChanged
-        If (a_inc.Text <> "" AndAlso Convert.ToInt16(a_inc.Text) > 255) Then
+        If (a_inc.Text <> "" AndAlso Val(a_inc.Text) > 255) Then
             a_inc.Text = "255"
         End If
 
@@ -115,7 +115,7 @@ Public Class Code_Condense_pops_form
     ''' Same 255 clamp, applied to the value increment.
     ''' </summary>
     Private Sub v_inc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles v_inc.TextChanged
-        If (v_inc.Text <> "" AndAlso Convert.ToInt16(v_inc.Text) > 255) Then
+        If (v_inc.Text <> "" AndAlso Val(v_inc.Text) > 255) Then
             v_inc.Text = "255"
         End If
     End Sub
@@ -163,6 +163,13 @@ Public Class Code_Condense_pops_form
             main_form.tooltip.Show("Value increment cannot be left blank.", v_inc, 2000)
             Return
         End If
+        ' Pasted text passes the keypress filters, so the three counts are checked for digits here.
+        For Each box As TextBox In {repeat_text, a_inc, v_inc}
+            If (box.Text Like "*[!0-9]*") Then
+                main_form.tooltip.Show("Please enter a whole number.", box, 2000)
+                Return
+            End If
+        Next
         ' Address and value go on as hex text unchanged. The three counts are converted to Int16
         ' and stay within 0-255 because of the clamps. Closing afterwards triggers the FormClosed
         ' handler.

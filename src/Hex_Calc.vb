@@ -605,7 +605,7 @@ Public Class Hex_Calc
                 End If
 
             Case 8
-            Case 48 To 58 '0-9
+            Case 48 To 57 '0-9
             Case Else
                 e.KeyChar = ChrW(Nothing)
         End Select
@@ -644,7 +644,7 @@ Public Class Hex_Calc
         ' Backspace, digits and both cases of A-F pass; everything else is dropped.
         Select Case Asc(e.KeyChar)
             Case 8
-            Case 48 To 58 '0-9
+            Case 48 To 57 '0-9
             Case 65 To 70
             Case 97 To 102
             Case Else
@@ -668,7 +668,7 @@ Public Class Hex_Calc
                         hex_text2.SelectionStart = hex_text2.Text.Length
                     End If
                 Else
-                    hex_text2.Text = Nothing
+                    Dec_text2.Text = Nothing
                 End If
             Catch ex As Exception
             End Try

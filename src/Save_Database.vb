@@ -10,6 +10,7 @@ Public Class Save_Database
         Dim codename_counter As Integer = 0
         Dim code_counter1 As Integer = 0
         Dim code_counter2 As Integer = 0
+        Dim id_start As Integer
 
         If main_form.save_file.ShowDialog = Windows.Forms.DialogResult.OK And main_form.save_file.FileName <> Nothing Then
 
@@ -25,16 +26,17 @@ Public Class Save_Database
             While codename_counter <> main_form.g_num
 
                 Try
-                    current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Text
-                    ' Game text must end in a 10-character id plus one character, with two more
-                    ' before it: "Game (ABCD_12345)" gives id "ABCD_12345" and name "Game".
-                    new_content.Write("_" & "S " & current_content.Substring(current_content.Length - 11, 10) & vbLf)
-                    new_content.Write("_G " & current_content.Substring(0, current_content.Length - 13) & vbLf)
-
                     ' c code loop init
                     main_form.c_num = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Count
 
                     code_counter1 = 0
+
+                    current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Text
+                    ' Game text is "name (id)", as load_database builds it: "Game (ABCD_12345)" gives id
+                    ' "ABCD_12345" and name "Game", and an id of any length is kept.
+                    id_start = current_content.LastIndexOf(" (") + 2
+                    new_content.Write("_" & "S " & current_content.Substring(id_start, current_content.Length - id_start - 1) & vbLf)
+                    new_content.Write("_G " & current_content.Substring(0, id_start - 2) & vbLf)
 
                 Catch ex As Exception
                 End Try
@@ -68,10 +70,10 @@ Public Class Save_Database
                         Try
                             current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Nodes.Item(code_counter2).Text
                             new_content.Write("_" & "L " & current_content & vbLf)
-                            code_counter2 += 1
                         Catch ex As Exception
 
                         End Try
+                        code_counter2 += 1
 
                     End While
 
@@ -94,9 +96,8 @@ Public Class Save_Database
             _temp_stream.Close()
             File.Delete(main_form.save_file.FileName & ".tmp")
 
-            ' Drops the trailing LF. At least one line must have been written, because empty
-            ' content makes Substring(0, -1) throw.
-            new_content.Write(current_content.Substring(0, current_content.Length - 1))
+            ' Drops the trailing LF; a database with no games is written empty.
+            If current_content <> Nothing Then new_content.Write(current_content.Substring(0, current_content.Length - 1))
 
             new_content.Close()
 

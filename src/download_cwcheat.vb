@@ -141,9 +141,20 @@ Public Class download_cwcheat
     End Sub
 
     Private Sub download_closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\cwcheat_temp.zip") = True Then
-            System.IO.File.Delete(My.Computer.FileSystem.SpecialDirectories.Temp & "\cwcheat_temp.zip")
-        End If
+        ' A download still running is cancelled, and its file is deleted once the download lets go of it.
+        wc.CancelAsync()
+        count = 0
+        Do While System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\cwcheat_temp.zip")
+            Try
+                System.IO.File.Delete(My.Computer.FileSystem.SpecialDirectories.Temp & "\cwcheat_temp.zip")
+            Catch a As Exception
+                count = count + 1
+                If count > 10000 Then
+                    Exit Do
+                End If
+            End Try
+            Application.DoEvents()
+        Loop
         If System.IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\version.txt") = True Then
             System.IO.File.Delete(My.Computer.FileSystem.SpecialDirectories.Temp & "\version.txt")
         End If
@@ -185,7 +196,7 @@ Public Class download_cwcheat
         Dim answer As DialogResult = MessageBox.Show("Ready to install.  Make sure your PSP is in USB mode." & vbNewLine & "                          Continue?", "Files Successfully Recieved", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
         If answer = DialogResult.OK Then
             Try
-                fastzip.ExtractZip(zipfile, find_psp(), Nothing)
+                fastzip.ExtractZip(zipfile, psp_path, Nothing)
             Catch e As Exception
                 MessageBox.Show("Unknown error occured while trying to write files to PSP." & vbNewLine & _
                                     "Error: " & e.Message, "Unknown Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -20,9 +20,10 @@ Public Class main_form
     Public Shared loaded As Boolean = False 'Keeps track of whether there is a database loaded
     ''' <summary>
     ''' Read by code_tree_AfterCheck to decide whether a node whose check changes is expanded, and
-    ''' cleared for a while by Uncheck_all_Nodes. Despite the name, True means expand.
+    ''' cleared for a while by Uncheck_all_Nodes. Despite the name, True means expand. It starts
+    ''' False, as expand_menu starts unchecked.
     ''' </summary>
-    Public Shared collapse_on_checked As Boolean = True 'Keeps track of the "Collapse On Check" property
+    Public Shared collapse_on_checked As Boolean = False 'Keeps track of the "Collapse On Check" property
     Public Shared g_num As Integer 'Not used but here just in case
     Public Shared c_num As Integer 'Not used but here just in case
     Public Shared h_num As Integer 'Not used but here just in case
@@ -435,8 +436,6 @@ Public Class main_form
 
     ''' <summary>
     ''' Toggles the menu check and its image, and collapse_on_checked then mirrors the new state.
-    ''' The field starts True while the item starts unchecked, so the first click leaves the field
-    ''' True.
     ''' </summary>
     Private Sub CollapseItemWhenCheckedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles expand_menu.Click
         If expand_menu.Checked = True Then
@@ -502,7 +501,7 @@ Public Class main_form
 
     ''' <summary>
     ''' Deletes by image index. The root (0) loses all its games but stays; a game (1), codename (3)
-    ''' or code (4) is removed with its subtree. The counters are not recomputed here.
+    ''' or code (4) is removed with its subtree, and the counters are recomputed.
     ''' </summary>
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delete_context.Click
         'Deletes currently selected treenode
@@ -538,6 +537,7 @@ Public Class main_form
                     changes = True
                 End If
         End Select
+        statistics()
     End Sub
 
     Private Sub AddGameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles add_game_context.Click
@@ -657,7 +657,7 @@ Public Class main_form
         If MessageBox.Show("Are you sure you would like to delete all checked objects?", "Confirm Delete", _
                            MessageBoxButtons.OKCancel, MessageBoxIcon.Hand) = Windows.Forms.DialogResult.OK Then
             ' The same pass runs nineteen times over the whole tree; once no checked node is left,
-            ' further passes remove nothing. Counters and the changes flag are not updated.
+            ' further passes remove nothing. Then the counters and the changes flag are updated.
             delete_checked(code_tree.Nodes)
             delete_checked(code_tree.Nodes)
             delete_checked(code_tree.Nodes)
@@ -677,6 +677,8 @@ Public Class main_form
             delete_checked(code_tree.Nodes)
             delete_checked(code_tree.Nodes)
             delete_checked(code_tree.Nodes)
+            statistics()
+            changes = True
         End If
     End Sub
 
@@ -861,6 +863,10 @@ Public Class main_form
         Else
             e.Node.SelectedImageIndex = e.Node.ImageIndex
         End If
+        ' The game boxes are filled from the game that owns the selection, and stay empty when its
+        ' text can't be parsed.
+        game_text.Text = Nothing
+        sony_text.Text = Nothing
         'Verify user input to insure no invalid data can be put into the code_tree (organization)
         Select Case e.Node.SelectedImageIndex
             Case 0
@@ -875,7 +881,7 @@ Public Class main_form
                 Try
                     ' Example: "Foo (ULUS-12345)" has 16 characters; the first 3 are the name and
                     ' the 10 from index 5 are the Sony code. Text shorter than 13 characters
-                    ' throws, and both boxes keep their previous text.
+                    ' throws, and both boxes stay empty.
                     game_text.Text = code_tree.SelectedNode.Text.Substring(0, code_tree.SelectedNode.Text.Length - 13)
                     sony_text.Text = code_tree.SelectedNode.Text.Substring(code_tree.SelectedNode.Text.Length - 11, 10)
                 Catch ex As Exception
@@ -891,9 +897,14 @@ Public Class main_form
                 codename_group.Enabled = True
                 code_group.Enabled = False
                 ' game_group stays enabled for codenames and codes so game_apply can rename the
-                ' owning game from any level; its boxes still hold the last game that was parsed.
+                ' owning game from any level; its boxes are parsed from that game as above.
                 game_group.Enabled = True
                 codename_text.Text = code_tree.SelectedNode.Text
+                Try
+                    game_text.Text = e.Node.Parent.Text.Substring(0, e.Node.Parent.Text.Length - 13)
+                    sony_text.Text = e.Node.Parent.Text.Substring(e.Node.Parent.Text.Length - 11, 10)
+                Catch ex As Exception
+                End Try
 
             Case 4 'Code
                 ' A code's enabled state lives in its codename's Tag.
@@ -906,6 +917,11 @@ Public Class main_form
                 game_group.Enabled = True
                 code_group.Enabled = True
                 code_text.Text = code_tree.SelectedNode.Text
+                Try
+                    game_text.Text = e.Node.Parent.Parent.Text.Substring(0, e.Node.Parent.Parent.Text.Length - 13)
+                    sony_text.Text = e.Node.Parent.Parent.Text.Substring(e.Node.Parent.Parent.Text.Length - 11, 10)
+                Catch ex As Exception
+                End Try
                 If Not POPS Then
                     Try
                         value_lbl.Text = Convert.ToInt32(code_text.Text.Substring(code_text.Text.Length - 8, 8), 16).ToString
@@ -991,11 +1007,14 @@ Public Class main_form
     End Sub
 
     ''' <summary>
-    ''' Also fires when AfterSelect sets the box for a node whose tag differs from it, so selecting
-    ''' nodes alone can set changes. The tag is written to the codename: the parent when a code is
+    ''' Also fires when AfterSelect sets the box from the codename's tag; the box then matches the
+    ''' tag and nothing changes. The tag is written to the codename: the parent when a code is
     ''' selected, otherwise the selected node.
     ''' </summary>
     Private Sub enabled_check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles enabled_check.CheckedChanged
+        Dim codename As TreeNode = code_tree.SelectedNode
+        If codename.SelectedImageIndex = 4 Then codename = codename.Parent
+        If (codename.Tag Is "enabled") = enabled_check.Checked Then Exit Sub
         changes = True
         If enabled_check.Checked = True Then
             If code_tree.SelectedNode.SelectedImageIndex = 4 Then

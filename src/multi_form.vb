@@ -3,32 +3,32 @@ Public Class multi_form
     'check each keypress on the textboxes to verify it is valid input for the box
 
     Private Sub code_num_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles code_num_text.KeyPress
-        ' And binds tighter than Or, so this reads (not backspace and below 48) or above 58.
-        ' Backspace and codes 48 to 58 pass, and any other key is swallowed by setting KeyChar to
-        ' Chr(0).
-        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 58 Then e.KeyChar = Chr(0)
+        ' And binds tighter than Or, so this reads (not backspace and below 48) or above 57.
+        ' Backspace and the digits 48 to 57 pass, and any other key is swallowed by setting KeyChar
+        ' to Chr(0).
+        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then e.KeyChar = Chr(0)
     End Sub
 
     Private Sub address_text_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles address_text.KeyPress
-        ' With And binding before Or, the keys that pass are backspace, codes 48 to 58, 65 to 70,
+        ' With And binding before Or, the keys that pass are backspace, codes 48 to 57, 65 to 70,
         ' 97 to 102 and a lowercase "x".
-        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 58 And Asc(e.KeyChar) < 65 Or Asc(e.KeyChar) > 70 And Asc(e.KeyChar) < 97 Or Asc(e.KeyChar) > 102 And e.KeyChar <> "x" Then e.KeyChar = Chr(0)
+        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 And Asc(e.KeyChar) < 65 Or Asc(e.KeyChar) > 70 And Asc(e.KeyChar) < 97 Or Asc(e.KeyChar) > 102 And e.KeyChar <> "x" Then e.KeyChar = Chr(0)
     End Sub
 
     Private Sub value_text_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles value_text.KeyPress
-        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 58 And Asc(e.KeyChar) < 65 Or Asc(e.KeyChar) > 70 And Asc(e.KeyChar) < 97 Or Asc(e.KeyChar) > 102 And e.KeyChar <> "x" Then e.KeyChar = Chr(0)
+        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 And Asc(e.KeyChar) < 65 Or Asc(e.KeyChar) > 70 And Asc(e.KeyChar) < 97 Or Asc(e.KeyChar) > 102 And e.KeyChar <> "x" Then e.KeyChar = Chr(0)
     End Sub
 
     Private Sub code_inc_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles repeat_text.KeyPress
-        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 58 Then e.KeyChar = Chr(0)
+        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then e.KeyChar = Chr(0)
     End Sub
 
     Private Sub address_inc_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles address_inc.KeyPress
-        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 58 Then e.KeyChar = Chr(0)
+        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then e.KeyChar = Chr(0)
     End Sub
 
     Private Sub value_inc_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles value_inc.KeyPress
-        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 58 Then e.KeyChar = Chr(0)
+        If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then e.KeyChar = Chr(0)
     End Sub
 
     ''' <summary>
@@ -128,6 +128,14 @@ Public Class multi_form
             error1 = True
             Return error1
         End If
+        ' Pasted text passes the keypress filters, so the four counts are checked for digits here.
+        For Each box As TextBox In {code_num_text, repeat_text, address_inc, value_inc}
+            If box.Text Like "*[!0-9]*" Then
+                main_form.tooltip.Show("Please enter a whole number.", box, 2000)
+                error1 = True
+                Return error1
+            End If
+        Next
         Return error1
     End Function
 

@@ -90,8 +90,8 @@ Public Class Pec_Converter
                     include_C = True
                     include_G = False
 
-                    ' Lines must be non-empty here, because an empty line makes Substring throw.
-                    _first_char = CurrentLine.Substring(0, 1)
+                    ' Left gives "" for a blank line, which matches no case and is skipped.
+                    _first_char = Left(CurrentLine, 1)
                     Select Case _first_char
                         ' Name header
                         Case "#"
@@ -211,7 +211,7 @@ Public Class Pec_Converter
                     End Select
 
                     ' Set after any line, so the closing prompt appears only when the input had at
-                    ' least one line.
+                    ' least one line; an empty input only brings the main form back.
                     include_S = True
 
                 End While
@@ -233,6 +233,9 @@ Public Class Pec_Converter
                         main_form.Show()
                     End If
 
+                Else
+                    progress_form.Hide()
+                    main_form.Show()
                 End If
 
             End If

@@ -54,14 +54,14 @@ Public Class AddTests
         Assert.True(main_form.changes AndAlso Main.Enabled)
     End Sub
 
-    Private Function Condense(ByVal value As String) As String
+    Private Function Condense(ByVal value As String, Optional ByVal repeat As String = "10") As String
         Pick(0)
         Context(Main.create_condensed_code)
         With Forms.Code_Condense_form
             .codename_text.Text = "Run"
             .address_text.Text = "0x00123456"
             .value_text.Text = value
-            .repeat_text.Text = "10"
+            .repeat_text.Text = repeat
             .address_inc.Text = "4"
             .value_inc.Text = "1"
             .create_btn.PerformClick()
@@ -75,16 +75,23 @@ Public Class AddTests
         Assert.Equal("Run: 0x80123456 0x000A0004 | 0x000000FF 0x00000001", Condense("0x000000FF"))
         Assert.Equal("Run: 0x80123456 0x000A0004 | 0x10001234 0x00000001", Condense("0x00001234"))
         Assert.Equal("Run: 0x40123456 0x000A0004 | 0x00012345 0x00000001", Condense("0x00012345"))
+        ' Pasted text that is not a number is refused, and the form stays open.
+        Assert.Equal("Run: 0x40123456 0x000A0004 | 0x00012345 0x00000001", Condense("0x000000FF", "ten"))
+        Assert.True(Forms.Code_Condense_form.Visible)
+        Forms.Code_Condense_form.Close()
         Open("pops.db")
         Pick(0)
         Context(Main.create_condensed_code)
         With Forms.Code_Condense_pops_form
             .codename_text.Text = "Run"
-            .repeat_text.Text = "300"
+            .repeat_text.Text = "ten"
             .Address_text.Text = "8001FAC0"
             .a_inc.Text = "4"
             .Value_text.Text = "00FF"
             .v_inc.Text = "16"
+            .create_btn.PerformClick()
+            Assert.True(.Visible)
+            .repeat_text.Text = "300"
             .create_btn.PerformClick()
         End With
         Assert.Equal("Run: 5000FF04 0010 | 8001FAC0 00FF", Codes(Main.code_tree.Nodes(0).Nodes(0).LastNode))
@@ -96,12 +103,20 @@ Public Class AddTests
         Pick(1)
         Context(Main.Create_Multi_Code)
         With Forms.multi_form
+            ' A colon typed into a number box is dropped, and pasted text that is not a number is refused.
+            For Each box As TextBox In {.code_num_text, .address_inc}
+                box.WindowTarget.OnMessage(Message.Create(box.Handle, &H102, New IntPtr(AscW(":"c)), IntPtr.Zero)) ' WM_CHAR
+            Next
+            Assert.Equal("", .code_num_text.Text & .address_inc.Text)
             .codename_text.Text = "Slot"
             .code_num_text.Text = "5"
             .repeat_text.Text = "3"
             .address_text.Text = "0x00000FFC"
             .value_text.Text = "0x00000001"
             .address_inc.Text = "4"
+            .value_inc.Text = "ten"
+            .create_button.PerformClick()
+            Assert.True(.Visible)
             .value_inc.Text = "300"
             .create_button.PerformClick()
         End With

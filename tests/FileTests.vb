@@ -33,14 +33,25 @@ Public Class FileTests
 
     <Fact>
     Public Sub SaveWritesTheDatabaseFormat()
-        Open("small.db")
-        Dim target As String = Scratch("saved.db")
-        Answer(target)
+        ' short.db's second game has an ID shorter than ten characters.
+        For Each name As String In {"small.db", "short.db"}
+            Open(name)
+            Dim target As String = Scratch("saved.db")
+            Answer(target)
+            Main.save_menu.PerformClick()
+            ' LF endings and no final newline; enabled code names are written as _C1.
+            Assert.Equal(File.ReadAllText(Path.Combine(Data, name)).TrimEnd(ChrW(10)), File.ReadAllText(target))
+            Assert.Equal("saved.db", Main.code_tree.Nodes(0).Text)
+            Assert.False(main_form.changes)
+        Next
+        ' With every game deleted, the file is written empty.
+        Pick()
+        Answer("OK")
+        Context(Main.delete_context)
+        Dim empty As String = Scratch("empty.db")
+        Answer(empty)
         Main.save_menu.PerformClick()
-        ' LF endings and no final newline; enabled code names are written as _C1.
-        Assert.Equal(File.ReadAllText(Path.Combine(Data, "small.db")).TrimEnd(ChrW(10)), File.ReadAllText(target))
-        Assert.Equal("saved.db", Main.code_tree.Nodes(0).Text)
-        Assert.False(main_form.changes)
+        Assert.Equal("", File.ReadAllText(empty))
     End Sub
 
     <Fact>
@@ -79,11 +90,18 @@ Public Class FileTests
         Dim target As String = Scratch("converted.db")
         Answer(Path.Combine(Data, "sample.inf"), target, "Yes")
         Main.pec_menu.PerformClick()
-        ' "$" and "." lines end a cheat and are dropped; a line outside a cheat is skipped.
+        ' "$" and "." lines end a cheat and are dropped; a line outside a cheat, or a blank one, is skipped.
         Assert.Equal("_S SLUS_00557|_G Racer|_C0 Infinite HP|_L 801430B8 FFFF|_L 801430BA 0063|_C0 Max Money|_L 80143000 FFFF|" &
                      "_S SLES_01234|_G Quest|_C0 Speed|_L 80150000 0001|", File.ReadAllText(target).Replace(vbLf, "|"))
         Assert.Equal("Converted.db", Main.code_tree.Nodes(0).Text)
         Assert.Equal("3", Main.total_codenames_label.Text)
         Assert.True(Main.Visible)
+        ' An empty file gives an empty database, and the main window comes back.
+        Dim empty As String = Scratch("empty.inf")
+        File.WriteAllText(empty, "")
+        Answer(empty, Scratch("empty.db"))
+        Main.pec_menu.PerformClick()
+        Assert.True(Main.Visible)
+        Assert.False(Forms.progress_form.Visible)
     End Sub
 End Class

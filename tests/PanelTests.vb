@@ -21,6 +21,10 @@ Public Class PanelTests
         Assert.Equal("Racer (ULUS-10041)", Apply("Racer", "ULUS-1004"))
         Assert.Equal("Racer (ULUS-10041)", Apply("", "ULUS-10041"))
         Assert.Equal("Drift (ULUS-99999)", Apply("Drift", "ULUS-99999"))
+        ' A code name picked straight from another game fills the boxes with that game.
+        Pick(1, 0)
+        Main.game_apply.PerformClick()
+        Assert.Equal("Quest (ULES-00151)", Main.code_tree.Nodes(0).Nodes(1).Text)
         Main.SwitchEditor.PerformClick()
         Pick(0)
         Assert.Equal("Drift (ULUS-99999)", Apply("Drift", "SLUS-12345"))
@@ -96,9 +100,12 @@ Public Class PanelTests
         Context(Main.delete_context)
         Assert.Equal("Infinite Money", Main.code_tree.Nodes(0).Nodes(0).Nodes.Cast(Of TreeNode).Single().Text)
         Main.code_tree.Nodes(0).Nodes(1).Checked = True
+        main_form.changes = False
         Answer("OK")
         Context(Main.delete_checked_context)
         Assert.Equal("Racer (ULUS-10041)", Main.code_tree.Nodes(0).Nodes.Cast(Of TreeNode).Single().Text)
+        Assert.True(main_form.changes)
+        Assert.Equal("1", Main.total_games_label.Text)
     End Sub
 
     ''' <summary>Each code name of the tree as "game | code name | its lines", in tree order.</summary>
