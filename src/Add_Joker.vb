@@ -13,7 +13,7 @@ Public Class Add_Joker
     Public value2 As ULong = &H0
     Public value3 As ULong = &H0
     Private temptree As New TreeView
-    Private Sub chklstbox_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles checkbox_list.ItemCheck
+    Private Sub checkbox_list_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles checkbox_list.ItemCheck
         ' ItemCheck fires before the check state changes, so CheckedItems does not yet count this
         ' item and the +1 stands for it. A fourth check is refused. When three are checked, an
         ' uncheck also meets the test, but forcing Unchecked is what the user asked for anyway.

@@ -1,7 +1,7 @@
 Public Class Add_code_form
 
     Private Sub save_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save_btn.Click
-        Dim new_total As Integer = 0
+        Dim new_index As Integer = 0
         'If code name was selected then proceed
         Select Case main_form.code_tree.SelectedNode.ImageIndex
 
@@ -34,8 +34,8 @@ Public Class Add_code_form
                 main_form.total_codes_label.Text = main_form.total_codes.ToString
                 ' Nodes.Add appends, so the last index is the new code and selecting it moves the
                 ' highlight there.
-                new_total = (main_form.code_tree.SelectedNode.Nodes.Count - 1)
-                main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Nodes(new_total)
+                new_index = (main_form.code_tree.SelectedNode.Nodes.Count - 1)
+                main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Nodes(new_index)
                 main_form.changes = True
                 Me.Close()
                 main_form.Enabled = True
@@ -65,8 +65,8 @@ Public Class Add_code_form
                 main_form.code_tree.SelectedNode.Parent.Nodes.Add(new_code)
                 main_form.total_codes += 1
                 main_form.total_codes_label.Text = main_form.total_codes.ToString
-                new_total = (main_form.code_tree.SelectedNode.Parent.Nodes.Count - 1)
-                main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Parent.Nodes(new_total)
+                new_index = (main_form.code_tree.SelectedNode.Parent.Nodes.Count - 1)
+                main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Parent.Nodes(new_index)
                 main_form.changes = True
                 Me.Close()
                 main_form.Enabled = True

@@ -5,7 +5,7 @@ Public Class Code_Condense_form
         Dim center As New Center_form
         center.centerform(Me)
     End Sub
-    Private Sub code_condenser_change(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub code_condenser_visible(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible = True Then
             Dim center As New Center_form
             center.centerform(Me)
@@ -65,7 +65,7 @@ Public Class Code_Condense_form
         End Select
 
     End Sub
-    Private Sub repeater_text(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles repeat_text.KeyPress
+    Private Sub repeat_text_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles repeat_text.KeyPress
         Select Case Asc(e.KeyChar)
             Case Keys.D0 To Keys.D9
             Case Keys.Back

@@ -13,7 +13,7 @@ Public Class Code_Condense_pops_form
     ''' VisibleChanged fires on hide as well as show, so only the becoming-visible case recenters;
     ''' this repeats the centering on every later show, not just the first load.
     ''' </summary>
-    Private Sub code_condenser_POPS_change(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub code_condenser_POPS_visible(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible = True Then
             Dim centerit As New Center_form
             centerit.centerform(Me)
@@ -83,7 +83,7 @@ Public Class Code_Condense_pops_form
             End If
         End If
     End Sub
-    Private Sub repeater_text(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles repeat_text.KeyPress
+    Private Sub repeat_text_keypress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles repeat_text.KeyPress
         Dim keychar As Integer = Asc(e.KeyChar)
         If (keychar < 48 OrElse keychar > 57) Then  'Check the digits
             If (keychar <> 8) Then

@@ -30,12 +30,12 @@ Public Class Hex_Calc
     ''' </summary>
     Public oper2 As String
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Hex_Calc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Passes the window handle, 200 and a flag value to Animate.AnimateWindow for the opening
-        ' effect; the closing call in form1_close uses a different flag value.
+        ' effect; the closing call in Hex_Calc_FormClosing uses a different flag value.
         Animate.AnimateWindow(Handle, 200, 393217)
     End Sub
-    Private Sub form1_close(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Hex_Calc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Animate.AnimateWindow(Handle, 200, 327682)
         ' Hands focus back to main_form once this helper window closes.
         Call main_form.Focus()
@@ -610,7 +610,7 @@ Public Class Hex_Calc
                 e.KeyChar = ChrW(Nothing)
         End Select
     End Sub
-    Private Sub dec_text2_texchanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dec_text2.TextChanged
+    Private Sub dec_text2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dec_text2.TextChanged
         ' A lone minus sign is still being typed, so no conversion is attempted.
         If Dec_text2.Text = "-" Then Exit Sub
         Try
@@ -652,7 +652,7 @@ Public Class Hex_Calc
         End Select
     End Sub
     Private Sub hex_text2_changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hex_text2.TextChanged
-        ' Same focus guard as dec_text2_texchanged, so only typing in this box triggers the
+        ' Same focus guard as dec_text2_TextChanged, so only typing in this box triggers the
         ' hex-to-float direction.
         If hex_text2.Focused Then
             Try

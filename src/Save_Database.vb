@@ -7,14 +7,14 @@ Public Class Save_Database
     ''' </summary>
     Public Shared Sub save_as()
         Dim current_content As String = Nothing
+        Dim game_counter As Integer = 0
         Dim codename_counter As Integer = 0
-        Dim code_counter1 As Integer = 0
-        Dim code_counter2 As Integer = 0
+        Dim code_counter As Integer = 0
         Dim id_start As Integer
 
         If main_form.save_file.ShowDialog = Windows.Forms.DialogResult.OK And main_form.save_file.FileName <> Nothing Then
 
-            main_form.g_num = main_form.code_tree.Nodes.Item(0).Nodes.Count
+            main_form.game_num = main_form.code_tree.Nodes.Item(0).Nodes.Count
 
 
             ' Content goes to a ".tmp" file first so the final LF can be stripped when it is
@@ -22,16 +22,16 @@ Public Class Save_Database
             Dim new_content As TextWriter = File.CreateText(main_form.save_file.FileName & ".tmp")
 
 
-            'codename loop
-            While codename_counter <> main_form.g_num
+            'game loop
+            While game_counter <> main_form.game_num
 
                 Try
-                    ' c code loop init
-                    main_form.c_num = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Count
+                    ' codename loop init
+                    main_form.codename_num = main_form.code_tree.Nodes.Item(0).Nodes.Item(game_counter).Nodes.Count
 
-                    code_counter1 = 0
+                    codename_counter = 0
 
-                    current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Text
+                    current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(game_counter).Text
                     ' Game text is "name (id)", as load_database builds it: "Game (ABCD_12345)" gives id
                     ' "ABCD_12345" and name "Game", and an id of any length is kept.
                     id_start = current_content.LastIndexOf(" (") + 2
@@ -41,59 +41,59 @@ Public Class Save_Database
                 Catch ex As Exception
                 End Try
 
-                'c code loop
-                While code_counter1 <> main_form.c_num
+                'codename loop
+                While codename_counter <> main_form.codename_num
 
                     Try
-                        current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Text
+                        current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(game_counter).Nodes.Item(codename_counter).Text
 
                         ' Is compares references, so only a Tag holding the interned "enabled"
                         ' literal counts. Any other Tag writes C0.
-                        If main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Tag Is "enabled" Then
+                        If main_form.code_tree.Nodes.Item(0).Nodes.Item(game_counter).Nodes.Item(codename_counter).Tag Is "enabled" Then
                             new_content.Write("_" & "C1 " & current_content & vbLf)
                         Else
                             new_content.Write("_" & "C0 " & current_content & vbLf)
                         End If
 
 
-                        ' code c2 loop init
-                        main_form.h_num = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Nodes.Count
+                        ' code loop init
+                        main_form.code_num = main_form.code_tree.Nodes.Item(0).Nodes.Item(game_counter).Nodes.Item(codename_counter).Nodes.Count
 
-                        code_counter2 = 0
+                        code_counter = 0
 
                     Catch ex As Exception
                     End Try
 
-                    ' code c2 loop
-                    While code_counter2 <> main_form.h_num
+                    ' code loop
+                    While code_counter <> main_form.code_num
 
                         Try
-                            current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(codename_counter).Nodes.Item(code_counter1).Nodes.Item(code_counter2).Text
+                            current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(game_counter).Nodes.Item(codename_counter).Nodes.Item(code_counter).Text
                             new_content.Write("_" & "L " & current_content & vbLf)
                         Catch ex As Exception
 
                         End Try
-                        code_counter2 += 1
+                        code_counter += 1
 
                     End While
 
-                    code_counter1 += 1
+                    codename_counter += 1
                 End While
 
-                codename_counter += 1
+                game_counter += 1
             End While
 
             new_content.Close()
 
 
             Dim temp_stream As New FileStream(main_form.save_file.FileName & ".tmp", FileMode.Open, FileAccess.Read)
-            Dim _temp_stream As New StreamReader(temp_stream)
+            Dim temp_reader As New StreamReader(temp_stream)
 
             new_content = File.CreateText(main_form.save_file.FileName)
-            current_content = _temp_stream.ReadToEnd
+            current_content = temp_reader.ReadToEnd
 
             temp_stream.Close()
-            _temp_stream.Close()
+            temp_reader.Close()
             File.Delete(main_form.save_file.FileName & ".tmp")
 
             ' Drops the trailing LF; a database with no games is written empty.

@@ -13,7 +13,7 @@ Public Class add_codename_form
     End Sub
 
     Private Sub save_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save_btn.Click
-        Dim new_total As Integer = 0
+        Dim new_index As Integer = 0
         'If "Code Library" is selected
         Select Case main_form.code_tree.SelectedNode.ImageIndex
             ' The library node is selected, so the new code name becomes its child. Node types
@@ -34,8 +34,8 @@ Public Class add_codename_form
                     Me.Close()
                     main_form.Enabled = True
                     ' Nodes.Add appends, so index Count - 1 is the new code name.
-                    new_total = (main_form.code_tree.SelectedNode.Nodes.Count - 1)
-                    main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Nodes(new_total)
+                    new_index = (main_form.code_tree.SelectedNode.Nodes.Count - 1)
+                    main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Nodes(new_index)
                     main_form.code_tree.Focus()
 
                 End If
@@ -53,8 +53,8 @@ Public Class add_codename_form
                     main_form.changes = True
                     Me.Close()
                     main_form.Enabled = True
-                    new_total = (main_form.code_tree.SelectedNode.Parent.Nodes.Count - 1)
-                    main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Parent.Nodes(new_total)
+                    new_index = (main_form.code_tree.SelectedNode.Parent.Nodes.Count - 1)
+                    main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Parent.Nodes(new_index)
                     main_form.code_tree.Focus()
 
                 End If
@@ -73,8 +73,8 @@ Public Class add_codename_form
                     main_form.changes = True
                     Me.Close()
                     main_form.Enabled = True
-                    new_total = (main_form.code_tree.SelectedNode.Parent.Parent.Nodes.Count - 1)
-                    main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Parent.Parent.Nodes(new_total)
+                    new_index = (main_form.code_tree.SelectedNode.Parent.Parent.Nodes.Count - 1)
+                    main_form.code_tree.SelectedNode = main_form.code_tree.SelectedNode.Parent.Parent.Nodes(new_index)
                     main_form.code_tree.Focus()
 
                 End If

@@ -2,7 +2,7 @@ Public Class add_game_form
 
     Private Sub save_game_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save_game.Click
         Dim pass As Boolean = True
-        Dim total_games_id As Integer = 0
+        Dim new_index As Integer = 0
 
         ' Must run before the Substring checks, which throw on text shorter than five characters.
         ' With MaxLength 10, passing it means exactly ten characters.
@@ -37,9 +37,9 @@ Public Class add_game_form
             main_form.total_games_label.Text = main_form.total_games.ToString
 
             ' Add appends, so the new game is the last child of the first root node.
-            total_games_id = main_form.code_tree.Nodes.Item(0).Nodes.Count - 1
+            new_index = main_form.code_tree.Nodes.Item(0).Nodes.Count - 1
 
-            main_form.code_tree.SelectedNode = main_form.code_tree.Nodes.Item(0).Nodes.Item(total_games_id)
+            main_form.code_tree.SelectedNode = main_form.code_tree.Nodes.Item(0).Nodes.Item(new_index)
 
             main_form.Enabled = True
             main_form.changes = True

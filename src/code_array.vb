@@ -15,7 +15,7 @@ Public Class code_array
         Dim code_node As TreeNode
         Dim codename_node As TreeNode = Nothing
         code_node = Nothing
-        Dim newcodename_node As TreeNode = Nothing
+        Dim game_node As TreeNode = Nothing
         Dim i As Integer
         Dim new_address_string As String = Nothing
         Dim address_increment_variable As Integer
@@ -26,17 +26,17 @@ Public Class code_array
         new_address = address.Substring(2, address.Length - 2)
         new_value = value.Substring(2, value.Length - 2)
 
-        ' Image index 2, 3 or 4 marks a name, cheat or code node, and each resolves to the name
+        ' Image index 2, 3 or 4 marks a game, cheat or code node, and each resolves to the game
         ' node. With any other index the parent stays Nothing and the first Add throws.
         Select Case main_form.code_tree.SelectedNode.SelectedImageIndex
             Case 2
-                newcodename_node = main_form.code_tree.SelectedNode
+                game_node = main_form.code_tree.SelectedNode
 
             Case 3
-                newcodename_node = main_form.code_tree.SelectedNode.Parent
+                game_node = main_form.code_tree.SelectedNode.Parent
 
             Case 4
-                newcodename_node = main_form.code_tree.SelectedNode.Parent.Parent
+                game_node = main_form.code_tree.SelectedNode.Parent.Parent
         End Select
 
         For i = 1 To repeater 'repeat array
@@ -47,7 +47,7 @@ Public Class code_array
                 code_node = New TreeNode(address & " " & value)
 
 
-                newcodename_node.Nodes.Add(codename_node)
+                game_node.Nodes.Add(codename_node)
                 codename_node.ImageIndex = 3
                 codename_node.SelectedImageIndex = 3
                 codename_node.Nodes.Add(code_node)
@@ -64,7 +64,7 @@ Public Class code_array
 
                 code_node = New TreeNode("0x" & new_address_string & " 0x" & new_value_string)
 
-                newcodename_node.Nodes.Add(codename_node)
+                game_node.Nodes.Add(codename_node)
                 codename_node.SelectedImageIndex = 3
                 codename_node.ImageIndex = 3
                 codename_node.Nodes.Add(code_node)

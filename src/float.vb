@@ -6,18 +6,18 @@ Public Class Float
 ''' </summary>
 Public Function FloatToHex(ByVal F As Single) As String
     Dim bytes As Byte()
-    Dim coun, index As Integer
+    Dim i, length As Integer
     Dim mem As New System.IO.MemoryStream
     Dim writer As New System.IO.BinaryWriter(mem)
     writer.Write(F)
     writer.Flush()
-    index = mem.Length
+    length = mem.Length
     bytes = mem.GetBuffer
     writer.Close()
     mem.Close()
     Dim Hex As String = ""
-    For coun = index - 1 To 0 Step -1
-        Hex = Hex & Right("00" & Conversion.Hex(bytes(coun)), 2)
+    For i = length - 1 To 0 Step -1
+        Hex = Hex & Right("00" & Conversion.Hex(bytes(i)), 2)
     Next
     Return Hex
 End Function

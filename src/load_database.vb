@@ -18,7 +18,7 @@ Public Class load_database
         main_form.code_tree.Nodes.Clear()
         Dim info As String = Nothing
 
-        Dim name_ As String = Nothing
+        Dim game_id As String = Nothing
         Dim CWcode As String = Nothing
         Dim code_name As String = Nothing
         Dim game_name As String = Nothing
@@ -36,8 +36,8 @@ Public Class load_database
         Dim totallines As Integer = 0
 
         Dim game_node As TreeNode = Nothing
-        Dim PSPcodes As Integer = 0
-        Dim text1 As Integer = 0
+        Dim pops_ids As Integer = 0
+        Dim label_counter As Integer = 0
         'count how many lines need to be read for the progressbar
         While Not linecount.ReadLine Is Nothing
             totallines = totallines + 1
@@ -61,7 +61,7 @@ Public Class load_database
 
         main_form.Hide()
         progress_form.Show()
-        text1 = 0
+        label_counter = 0
 
         While Not r.EndOfStream
 
@@ -71,12 +71,12 @@ Public Class load_database
                 ' Lines shorter than three characters throw here, and the empty Catch skips them.
                 Select Case info.Substring(0, 3).ToUpper
                     Case "_S "
-                        name_ = info.Substring(3, info.Length - 3)
+                        game_id = info.Substring(3, info.Length - 3)
                         ' This consumes the line after "_S ". Its text after three characters
                         ' becomes the title, with the ID in brackets, so "_S X" followed by "_G Y"
                         ' gives "Y (X)".
                         info = r.ReadLine
-                        game_name = info.Substring(3, info.Length - 3) + " (" + name_ + ")"
+                        game_name = info.Substring(3, info.Length - 3) + " (" + game_id + ")"
 
                         If game_name.Length > 0 Then
                             If game_name.Substring(0, 1) = " " Then
@@ -91,8 +91,8 @@ Public Class load_database
                         main_form.code_tree.Nodes(0).Nodes.Add(game_node)
                         ' An ID shorter than five characters throws here after its node is added,
                         ' so that game stays in the tree but is not counted.
-                        If name_.Substring(4, 1) = "_" Then
-                            PSPcodes = PSPcodes + 1
+                        If game_id.Substring(4, 1) = "_" Then
+                            pops_ids = pops_ids + 1
                         End If
                         ' This covers the extra line read above, because PerformStep runs once per
                         ' loop pass.
@@ -160,13 +160,13 @@ Public Class load_database
             ' For example, Value 50 with Maximum 200 gives 25.
             Dim percent As Integer = Convert.ToInt32((progress_form.progressbar.Value / progress_form.progressbar.Maximum) * 100)
             ' The label is rewritten on every third pass, or at the end.
-            If text1 = 2 Or percent > 99 Then
+            If label_counter = 2 Or percent > 99 Then
 
                 progress_form.Label1.Text = "Loading Database..." + percent.ToString + "%"
 
             End If
-            text1 = text1 + 1
-            If text1 > 2 Then text1 = 0
+            label_counter = label_counter + 1
+            If label_counter > 2 Then label_counter = 0
 
             progress_form.progressbar.PerformStep()
 
@@ -177,7 +177,7 @@ Public Class load_database
 
         ' The POPS editor is chosen when more than three IDs have "_" at position five, and the
         ' standard editor otherwise.
-        If PSPcodes > 3 Then
+        If pops_ids > 3 Then
             If Not main_form.POPS Then main_form.SwitchEditor.PerformClick()
         Else
             If main_form.POPS Then main_form.SwitchEditor.PerformClick()

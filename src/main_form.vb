@@ -20,13 +20,13 @@ Public Class main_form
     Public Shared loaded As Boolean = False 'Keeps track of whether there is a database loaded
     ''' <summary>
     ''' Read by code_tree_AfterCheck to decide whether a node whose check changes is expanded, and
-    ''' cleared for a while by Uncheck_all_Nodes. Despite the name, True means expand. It starts
-    ''' False, as expand_menu starts unchecked.
+    ''' cleared for a while by Uncheck_all_Nodes. It starts False, as expand_menu starts unchecked.
     ''' </summary>
-    Public Shared collapse_on_checked As Boolean = False 'Keeps track of the "Collapse On Check" property
-    Public Shared g_num As Integer 'Not used but here just in case
-    Public Shared c_num As Integer 'Not used but here just in case
-    Public Shared h_num As Integer 'Not used but here just in case
+    Public Shared expand_on_checked As Boolean = False 'Keeps track of the "Expand Item When Checked" property
+    ' Loop bounds of Save_Database.save_as: the games, a game's codenames and a codename's codes.
+    Public Shared game_num As Integer
+    Public Shared codename_num As Integer
+    Public Shared code_num As Integer
     ''' <summary>
     ''' True selects the POPS layout: code input is checked as "801430B8 FFFF" instead of
     ''' "0x12345678 0x0000FFFF", value_lbl decodes 4 hex digits instead of 8, and the POPS add and
@@ -435,9 +435,9 @@ Public Class main_form
     End Sub
 
     ''' <summary>
-    ''' Toggles the menu check and its image, and collapse_on_checked then mirrors the new state.
+    ''' Toggles the menu check and its image, and expand_on_checked then mirrors the new state.
     ''' </summary>
-    Private Sub CollapseItemWhenCheckedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles expand_menu.Click
+    Private Sub ExpandItemWhenCheckedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles expand_menu.Click
         If expand_menu.Checked = True Then
             expand_menu.Checked = False
             expand_menu.Image = My.Resources.unchecked
@@ -446,8 +446,8 @@ Public Class main_form
             expand_menu.Image = My.Resources.checked
         End If
         If expand_menu.Checked = False Then
-            collapse_on_checked = False
-        Else : collapse_on_checked = True
+            expand_on_checked = False
+        Else : expand_on_checked = True
         End If
     End Sub
 
@@ -740,10 +740,10 @@ Public Class main_form
     Private Sub Uncheck_all_Nodes(ByRef nodes As TreeNodeCollection)
         Dim nd As TreeNode
         Dim current_setting As Boolean
-        current_setting = collapse_on_checked
+        current_setting = expand_on_checked
         ' Forced False while unchecking so AfterCheck does not expand the nodes this loop
         ' collapses; each call restores the saved value at its end.
-        collapse_on_checked = False
+        expand_on_checked = False
         code_tree.BeginUpdate()
         For Each nd In nodes
             Application.DoEvents()
@@ -758,7 +758,7 @@ Public Class main_form
             End If
         Next nd
         code_tree.EndUpdate()
-        collapse_on_checked = current_setting
+        expand_on_checked = current_setting
     End Sub
 
     Private Sub AddArrayCodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Create_Multi_Code.Click
@@ -800,7 +800,7 @@ Public Class main_form
         'The following if statement checks to see if the node that's checked is a child node.
         If parent_node.Parent IsNot Nothing AndAlso parent_node IsNot Nothing Then
             'If it is a child node, expand the code and all of the children
-            If collapse_on_checked Then parent_node.Expand()
+            If expand_on_checked Then parent_node.Expand()
             '
             'Pass the check state of the node on to all of its children.
             '
@@ -831,7 +831,7 @@ Public Class main_form
         MessageBox.Show(e.ToString)
     End Sub
 
-    Private Sub treeView1_BeforeCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles code_tree.BeforeCheck
+    Private Sub code_tree_BeforeCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles code_tree.BeforeCheck
         'This is used to disallow the user from checking off the
         'database node
         If e.Node.ImageIndex = 0 Then

@@ -19,7 +19,7 @@ Public Class multi_form
         If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 And Asc(e.KeyChar) < 65 Or Asc(e.KeyChar) > 70 And Asc(e.KeyChar) < 97 Or Asc(e.KeyChar) > 102 And e.KeyChar <> "x" Then e.KeyChar = Chr(0)
     End Sub
 
-    Private Sub code_inc_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles repeat_text.KeyPress
+    Private Sub repeat_text_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles repeat_text.KeyPress
         If Not Asc(e.KeyChar) = 8 And Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then e.KeyChar = Chr(0)
     End Sub
 

@@ -14,10 +14,10 @@ Public Class Pec_Converter
         Dim include_C As Boolean = False
         Dim include_G As Boolean = False
         Dim include_S As Boolean = False
-        Dim gamename As String = Nothing
+        Dim CodeName As String = Nothing
         Dim first_R_Number As Integer = 0
         Dim SectionName As String = Nothing
-        Dim CodeName As String = Nothing
+        Dim GameName As String = Nothing
         Dim CurrentLine As String = Nothing
 
         Dim newLineProgress As Integer = 0
@@ -102,22 +102,22 @@ Public Class Pec_Converter
 
                             ' Drops the "#" and the last 11 characters. A name over 36 characters
                             ' is cut so the whole line, "_G " included, is 35 characters.
-                            CodeName = "_G " & CurrentLine.Substring(1, CurrentLine.Length - 12)
+                            GameName = "_G " & CurrentLine.Substring(1, CurrentLine.Length - 12)
                             If CurrentLine.Substring(1, CurrentLine.Length - 12).Length > 36 Then
-                                CodeName = CodeName.Substring(0, 35)
+                                GameName = GameName.Substring(0, 35)
                             End If
 
                             new_database.Write("_" & "S " & SectionName & vbLf)
-                            new_database.Write(CodeName & vbLf)
+                            new_database.Write(GameName & vbLf)
 
                         Case """"
 
                             ' A line over 36 characters, "_C0 " included, is cut to 35.
-                            gamename = "_C0 " & CurrentLine.Substring(1, CurrentLine.Length - 1)
-                            If gamename.Length > 36 Then
-                                gamename = gamename.Substring(0, 35)
+                            CodeName = "_C0 " & CurrentLine.Substring(1, CurrentLine.Length - 1)
+                            If CodeName.Length > 36 Then
+                                CodeName = CodeName.Substring(0, 35)
                             End If
-                            new_database.Write(gamename & vbLf)
+                            new_database.Write(CodeName & vbLf)
 
                             'read til the end of the section
                             While include_C = True
@@ -159,11 +159,11 @@ Public Class Pec_Converter
                                             SectionName = CurrentLine.Substring(CurrentLine.Length - 10, 4) & "_" & CurrentLine.Substring(CurrentLine.Length - 5, 5)
                                             new_database.Write("_S " & SectionName & vbLf)
 
-                                            CodeName = "_G " & CurrentLine.Substring(1, CurrentLine.Length - 12)
+                                            GameName = "_G " & CurrentLine.Substring(1, CurrentLine.Length - 12)
                                             If CurrentLine.Substring(1, CurrentLine.Length - 12).Length > 36 Then
-                                                CodeName = CodeName.Substring(0, 35)
+                                                GameName = GameName.Substring(0, 35)
                                             End If
-                                            new_database.Write(CodeName & vbLf)
+                                            new_database.Write(GameName & vbLf)
 
 
                                         ' A cheat right after another writes its name and keeps
@@ -173,11 +173,11 @@ Public Class Pec_Converter
                                             include_C = False
                                             include_G = True
 
-                                            gamename = "_C0 " & CurrentLine.Substring(1, CurrentLine.Length - 1)
-                                            If gamename.Length > 36 Then
-                                                gamename = gamename.Substring(0, 35)
+                                            CodeName = "_C0 " & CurrentLine.Substring(1, CurrentLine.Length - 1)
+                                            If CodeName.Length > 36 Then
+                                                CodeName = CodeName.Substring(0, 35)
                                             End If
-                                            new_database.Write(gamename & vbLf)
+                                            new_database.Write(CodeName & vbLf)
 
                                         ' Lines starting with these characters end the block and
                                         ' are dropped.

@@ -70,9 +70,9 @@ Public Class PanelTests
     <Fact>
     Public Sub CheckingANodeChecksItsChildrenButNotTheRoot()
         Open("small.db")
-        main_form.collapse_on_checked = False
+        main_form.expand_on_checked = False
         Main.expand_menu.PerformClick()
-        Assert.True(main_form.collapse_on_checked)
+        Assert.True(main_form.expand_on_checked)
         Dim game As TreeNode = Main.code_tree.Nodes(0).Nodes(0)
         game.Checked = True
         Assert.True(game.IsExpanded)
