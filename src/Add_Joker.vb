@@ -1,5 +1,4 @@
 Imports System.Windows.Forms
-Imports CWcheat_Database_Editor.Center_form
 ''' <summary>
 ''' This dialog turns up to three checked buttons into a 0xD0000000 activator line placed first
 ''' under the chosen code entry.
@@ -172,7 +171,6 @@ Public Class Add_Joker
         temptree.Nodes.Clear()
         check_values()
         Dim tempnode As TreeNode = Nothing
-        Dim selectednode As TreeNode = Nothing
         ' Each button maps to a distinct single bit and can be checked only once, so adding the
         ' three values equals OR-ing them. For example, Home plus Cross is &H10000 + &H4000 =
         ' &H14000.
@@ -214,8 +212,7 @@ Public Class Add_Joker
                 ' the new activator be added first, with the old lines following it. Only the text
                 ' is carried over; every rebuilt line gets Tag "code" and image index 4.
                 For Each treenode As TreeNode In main_form.code_tree.SelectedNode.Nodes
-                    selectednode = treenode
-                    tempnode = New TreeNode(selectednode.Text)
+                    tempnode = New TreeNode(treenode.Text)
                     temptree.Nodes.Add(tempnode)
                     tempnode = Nothing
                 Next
@@ -223,8 +220,7 @@ Public Class Add_Joker
                 main_form.code_tree.SelectedNode.Nodes.Clear()
                 main_form.code_tree.SelectedNode.Nodes.Add(newnode)
                 For Each treenode As TreeNode In temptree.Nodes
-                    selectednode = treenode
-                    tempnode = New TreeNode(selectednode.Text)
+                    tempnode = New TreeNode(treenode.Text)
                     tempnode.Tag = "code"
                     tempnode.ImageIndex = 4
                     main_form.code_tree.SelectedNode.Nodes.Add(tempnode)
@@ -243,8 +239,7 @@ Public Class Add_Joker
                     End If
                 End If
                 For Each treenode As TreeNode In main_form.code_tree.SelectedNode.Nodes
-                    selectednode = treenode
-                    tempnode = New TreeNode(selectednode.Text)
+                    tempnode = New TreeNode(treenode.Text)
                     temptree.Nodes.Add(tempnode)
                     tempnode = Nothing
                 Next
@@ -252,8 +247,7 @@ Public Class Add_Joker
                 main_form.code_tree.SelectedNode.Nodes.Clear()
                 main_form.code_tree.SelectedNode.Nodes.Add(newnode)
                 For Each treenode As TreeNode In temptree.Nodes
-                    selectednode = treenode
-                    tempnode = New TreeNode(selectednode.Text)
+                    tempnode = New TreeNode(treenode.Text)
                     tempnode.Tag = "code"
                     tempnode.ImageIndex = 4
                     main_form.code_tree.SelectedNode.Nodes.Add(tempnode)

@@ -31,12 +31,11 @@ Public Class Hex_Calc
     Public oper2 As String
 
     Private Sub Hex_Calc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Passes the window handle, 200 and a flag value to Animate.AnimateWindow for the opening
-        ' effect; the closing call in Hex_Calc_FormClosing uses a different flag value.
-        Animate.AnimateWindow(Handle, 200, 393217)
+        ' Slides the window open left to right; Hex_Calc_FormClosing slides it shut the other way.
+        Animate.AnimateWindow(Handle, 200, Animate.AW_SLIDE Or Animate.AW_ACTIVATE Or Animate.AW_HOR_POSITIVE)
     End Sub
     Private Sub Hex_Calc_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Animate.AnimateWindow(Handle, 200, 327682)
+        Animate.AnimateWindow(Handle, 200, Animate.AW_SLIDE Or Animate.AW_HIDE Or Animate.AW_HOR_NEGATIVE)
         ' Hands focus back to main_form once this helper window closes.
         Call main_form.Focus()
     End Sub
@@ -441,7 +440,6 @@ Public Class Hex_Calc
         calc_text.Text = Nothing
         oper1 = Nothing
         oper2 = Nothing
-        edit = False
     End Sub
     Private Sub Hex_Calc_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Keys typed into any converter box are left to that box. Without these checks they would
@@ -571,10 +569,8 @@ Public Class Hex_Calc
     End Sub
     Private Sub hex_text_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hex_text.TextChanged
         If hex_text.Text > Nothing Then
-            Dim str As String = hex_text.Text
             ' Eight hex digits at most, so the value never exceeds 4294967295.
-            Dim str2 As Long = Convert.ToInt64(str, 16)
-            dec_text.Text = str2.ToString
+            dec_text.Text = Convert.ToInt64(hex_text.Text, 16).ToString
 
             If hex_text.Text.Length > 0 Then
                 ' Setting dec_text runs dec_text_TextChanged, which assigns this box again from

@@ -35,7 +35,7 @@ Public Class Save_Database
                     ' Game text is "name (id)", as load_database builds it: "Game (ABCD_12345)" gives id
                     ' "ABCD_12345" and name "Game", and an id of any length is kept.
                     id_start = current_content.LastIndexOf(" (") + 2
-                    new_content.Write("_" & "S " & current_content.Substring(id_start, current_content.Length - id_start - 1) & vbLf)
+                    new_content.Write("_S " & current_content.Substring(id_start, current_content.Length - id_start - 1) & vbLf)
                     new_content.Write("_G " & current_content.Substring(0, id_start - 2) & vbLf)
 
                 Catch ex As Exception
@@ -50,9 +50,9 @@ Public Class Save_Database
                         ' Is compares references, so only a Tag holding the interned "enabled"
                         ' literal counts. Any other Tag writes C0.
                         If main_form.code_tree.Nodes.Item(0).Nodes.Item(game_counter).Nodes.Item(codename_counter).Tag Is "enabled" Then
-                            new_content.Write("_" & "C1 " & current_content & vbLf)
+                            new_content.Write("_C1 " & current_content & vbLf)
                         Else
-                            new_content.Write("_" & "C0 " & current_content & vbLf)
+                            new_content.Write("_C0 " & current_content & vbLf)
                         End If
 
 
@@ -69,7 +69,7 @@ Public Class Save_Database
 
                         Try
                             current_content = main_form.code_tree.Nodes.Item(0).Nodes.Item(game_counter).Nodes.Item(codename_counter).Nodes.Item(code_counter).Text
-                            new_content.Write("_" & "L " & current_content & vbLf)
+                            new_content.Write("_L " & current_content & vbLf)
                         Catch ex As Exception
 
                         End Try

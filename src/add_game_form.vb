@@ -1,7 +1,6 @@
 Public Class add_game_form
 
     Private Sub save_game_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles save_game.Click
-        Dim pass As Boolean = True
         Dim new_index As Integer = 0
 
         ' Must run before the Substring checks, which throw on text shorter than five characters.
@@ -17,7 +16,7 @@ Public Class add_game_form
                 main_form.tooltip.Show("Invalid Sony Code. Example: ULUS-12345", add_sony_text, 2000)
                 Exit Sub
             End If
-        ElseIf main_form.POPS = pass Then
+        ElseIf main_form.POPS = True Then
             If add_sony_text.Text.Substring(4, 1) <> "_" Then
                 main_form.tooltip.Show("Invalid Sony Code. Example: SLUS_12345", add_sony_text, 2000)
                 Exit Sub

@@ -10,8 +10,6 @@ Public Class code_array
     ''' </summary>
     Public Shared Sub array_maker(ByVal code_name As String, ByVal code_number As Integer, ByVal repeater As Integer, ByVal address As String, ByVal value As String, ByVal address_increment As Integer, ByVal value_increment As Integer)
 
-        Dim new_address As String = Nothing
-        Dim new_value As String = Nothing
         Dim code_node As TreeNode
         Dim codename_node As TreeNode = Nothing
         code_node = Nothing
@@ -22,9 +20,6 @@ Public Class code_array
         Dim new_value_string As String = Nothing
         Dim value_increment_variable As Integer = value_increment
         address_increment_variable = address_increment
-
-        new_address = address.Substring(2, address.Length - 2)
-        new_value = value.Substring(2, value.Length - 2)
 
         ' Image index 2, 3 or 4 marks a game, cheat or code node, and each resolves to the game
         ' node. With any other index the parent stays Nothing and the first Add throws.

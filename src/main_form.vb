@@ -89,9 +89,6 @@ Public Class main_form
     ''' </summary>
     Private Sub game_apply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles game_apply.Click
         'The game name's apply button on the main form
-        Dim pops_string As Boolean 'POPS String
-        ' A Boolean assigned 1 becomes True, so "Case pops_string" below is the POPS-mode branch.
-        pops_string = 1 'Used when in POPS mode
 
         'Verify user input to insure no invalid data can be put into the code_tree (formatting)
         Select Case code_tree.SelectedNode.SelectedImageIndex
@@ -119,7 +116,7 @@ Public Class main_form
                             tooltip.Show("Invalid Sony Code. Example: ULUS-12345", sony_text, 2000)
                             Exit Sub
                         End If
-                    Case pops_string
+                    Case True
                         If sony_text.Text.Substring(4, 1) <> "_" Then
                             tooltip.Show("Invalid Sony Code.  Example: SLUS_12345", sony_text, 2000)
                             Exit Sub
@@ -150,7 +147,7 @@ Public Class main_form
                             tooltip.Show("Invalid Sony Code. Example: ULUS-12345", sony_text, 2000)
                             Exit Sub
                         End If
-                    Case pops_string
+                    Case True
                         If sony_text.Text.Substring(4, 1) <> "_" Then
                             tooltip.Show("Invalid Sony Code.  Example: SLUS_12345", sony_text, 2000)
                             Exit Sub
@@ -179,7 +176,7 @@ Public Class main_form
                             tooltip.Show("Invalid Sony Code. Example: ULUS-12345", sony_text, 2000)
                             Exit Sub
                         End If
-                    Case pops_string
+                    Case True
                         If sony_text.Text.Substring(4, 1) <> "_" Then
                             tooltip.Show("Invalid Sony Code.  Example: SLUS_12345", sony_text, 2000)
                             Exit Sub
@@ -582,7 +579,6 @@ Public Class main_form
                 delete_context.Enabled = True
                 toclipboard_context.Enabled = True
                 add_code_context.Enabled = False
-                add_code_context.Enabled = False
                 add_codename_context.Enabled = False
                 add_game_context.Enabled = True
                 delete_checked_context.Enabled = True
@@ -804,10 +800,8 @@ Public Class main_form
             '
             'Pass the check state of the node on to all of its children.
             '
-            Dim temp_checked As Boolean = False
-            If parent_node.Checked Then temp_checked = True
             If parent_node.Nodes.Count > 0 Then
-                ChangeCheckState(parent_node, temp_checked)
+                ChangeCheckState(parent_node, parent_node.Checked)
             End If
         End If
     End Sub
@@ -1132,10 +1126,10 @@ Public Class main_form
         'of the form instead of just showing up.  Looks nice.
         If Me.Visible Then
             'make it animate
-            Animate.AnimateWindow(Me.Handle, 300, 131088)
+            Animate.AnimateWindow(Me.Handle, 300, Animate.AW_ACTIVATE Or Animate.AW_CENTER)
         Else
             'make it animate
-            Animate.AnimateWindow(Me.Handle, 300, 65552)
+            Animate.AnimateWindow(Me.Handle, 300, Animate.AW_HIDE Or Animate.AW_CENTER)
         End If
     End Sub
 
@@ -1152,13 +1146,12 @@ Public Class main_form
             Dim help_path As String = Nothing
             ' The help file is looked for in the program's startup folder.
             help_path = Application.StartupPath & "\CWcheatDBE Help.chm"
-            Dim p As System.Diagnostics.Process
             Dim i As ProcessStartInfo
             i = New ProcessStartInfo(help_path)
             i.WindowStyle = ProcessWindowStyle.Maximized
             ' Process.Start opens the file with its associated viewer, maximized; any failure,
             ' such as a missing file, lands in the Catch below and is shown in a message box.
-            p = Process.Start(i)
+            Process.Start(i)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Help file not found.", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

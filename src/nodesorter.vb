@@ -34,7 +34,6 @@ Public Class nodesorter
                 Return positions(tx).CompareTo(positions(ty))
             End If
 
-            Compare = 1
             Return 1
         End If
         Compare = String.Compare(tx.Text, ty.Text)

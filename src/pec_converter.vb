@@ -10,12 +10,10 @@ Public Class Pec_Converter
 
         Dim total_lines As Integer = 0
         Dim progress_Value As Integer = 0
-        Dim Gamesection As Boolean = True
         Dim include_C As Boolean = False
         Dim include_G As Boolean = False
         Dim include_S As Boolean = False
         Dim CodeName As String = Nothing
-        Dim first_R_Number As Integer = 0
         Dim SectionName As String = Nothing
         Dim GameName As String = Nothing
         Dim CurrentLine As String = Nothing
@@ -107,7 +105,7 @@ Public Class Pec_Converter
                                 GameName = GameName.Substring(0, 35)
                             End If
 
-                            new_database.Write("_" & "S " & SectionName & vbLf)
+                            new_database.Write("_S " & SectionName & vbLf)
                             new_database.Write(GameName & vbLf)
 
                         Case """"
